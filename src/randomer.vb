@@ -1,0 +1,4 @@
+Public Class randomer
+    Public objRam As New Random
+
+End Class

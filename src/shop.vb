@@ -1,0 +1,3 @@
+Public Class shop
+
+End Class

@@ -1,0 +1,3 @@
+Public Class zhuansheng
+
+End Class

@@ -1,0 +1,71 @@
+''' <summary>The main window: login, browsing, 执行修改, 按条件排序 and 按条件查找.</summary>
+Public Class MainWindowTests
+    Inherits UiTest
+
+    <Fact>
+    Public Sub LoginShowsFirstCharacter()
+        Dim f = Login()
+        Assert.True(f.Visible)
+        Assert.Equal("archer", f.txtName.Text)
+        Assert.Equal("alice", f.txtID.Text)
+        Assert.Equal("1 / 5", f.txtRecordPosition.Text)
+    End Sub
+
+    <Fact>
+    Public Sub MoveButtonsWalkTheRows()
+        Dim f = Login()
+        Click(f.btnMoveNext)
+        Assert.Equal("knight", f.txtName.Text)
+        Assert.Equal("2 / 5", f.txtRecordPosition.Text)
+        Click(f.btnMoveLast)
+        Assert.Equal("剑客", f.txtName.Text)
+        Assert.Equal("5 / 5", f.txtRecordPosition.Text)
+        Click(f.btnPrevious)
+        Assert.Equal("priest", f.txtName.Text)
+        Click(f.btnMoveFirst)
+        Assert.Equal("archer", f.txtName.Text)
+        Click(f.btnPrevious)
+        Assert.Equal("1 / 5", f.txtRecordPosition.Text)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateWritesTheShownRowAndStaysOnIt()
+        Dim f = Login()
+        Click(f.btnMoveNext)
+        f.txtMONEY.Text = "777"
+        f.txtLV.Text = "31"
+        Assert.Equal("", Click(f.btnUpdate))
+        Assert.Equal(777, Scalar("SELECT money FROM gdb0101.pc WHERE char_name = 'knight'"))
+        Assert.Equal(31, Scalar("SELECT level FROM gdb0101.pc WHERE char_name = 'knight'"))
+        Assert.Equal(3000, Scalar("SELECT money FROM gdb0101.pc WHERE char_name = 'archer'"))
+        Assert.Equal("knight", f.txtName.Text)
+        Assert.Equal("777", f.txtMONEY.Text)
+        Assert.Equal("2 / 5", f.txtRecordPosition.Text)
+        Assert.Equal("设置成功", f.ToolStripStatusLabel1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SortByMoneyShowsTheRichestFirst()
+        Dim f = Login()
+        Click(f.btnMoveLast)
+        f.cboSort.SelectedIndex = 9
+        Assert.Equal("mage", f.txtName.Text)
+        Assert.Equal("1 / 5", f.txtRecordPosition.Text)
+        Click(f.btnMoveNext)
+        Assert.Equal("剑客", f.txtName.Text)
+        Assert.Equal("排序显示", f.ToolStripStatusLabel1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub FindByCharacterAndAccountFiltersTheRows()
+        Dim f = Login()
+        f.txtSearch.Text = "剑"
+        f.cboSearch.SelectedIndex = 1
+        Assert.Equal("剑客", f.txtName.Text)
+        Assert.Equal("1 / 1", f.txtRecordPosition.Text)
+        f.txtSearch.Text = "bob"
+        f.cboSearch.SelectedIndex = 0
+        Assert.Equal("2", f.txtRecordPosition.Text.Split("/"c)(1).Trim())
+        Assert.Equal("bob", f.txtID.Text)
+    End Sub
+End Class
