@@ -43,9 +43,11 @@ CREATE TABLE pc (
   eo6 INT NOT NULL DEFAULT 0
 );
 
--- The storage of an account: 80 slots of item (it), level or amount (io) and attributes (ioo).
+-- The storage of an account and its mall coins (point): 80 slots of item (it), level or amount
+-- (io) and attributes (ioo).
 CREATE TABLE store (
   user_id VARCHAR(20) NOT NULL PRIMARY KEY,
+  point INT NOT NULL DEFAULT 0,
   it0 INT NOT NULL DEFAULT 0, io0 INT NOT NULL DEFAULT 0, ioo0 INT NOT NULL DEFAULT 0,
   it1 INT NOT NULL DEFAULT 0, io1 INT NOT NULL DEFAULT 0, ioo1 INT NOT NULL DEFAULT 0,
   it2 INT NOT NULL DEFAULT 0, io2 INT NOT NULL DEFAULT 0, ioo2 INT NOT NULL DEFAULT 0,
@@ -145,8 +147,8 @@ INSERT INTO pc (char_name, user_id, levelup_point, strength, dexterity, intellig
 INSERT INTO inventory (char_name, it39, io39) VALUES
   ('archer', 0, 0), ('knight', 0, 0), ('mage', 7001, 3), ('priest', 0, 0), ('剑客', 0, 0);
 
-INSERT INTO store (user_id, it0, io0, ioo0, it1, io1, ioo1) VALUES
-  ('alice', 1001, 1, 0, 2002, 5, 0), ('bob', 0, 0, 0, 0, 0, 0), ('tom', 3003, 3, 0, 0, 0, 0);
+INSERT INTO store (user_id, point, it0, io0, ioo0, it1, io1, ioo1) VALUES
+  ('alice', 100, 1001, 1, 0, 2002, 5, 0), ('bob', 0, 0, 0, 0, 0, 0, 0), ('tom', 2500, 3003, 3, 0, 0, 0, 0);
 
 DROP DATABASE IF EXISTS seal_member;
 CREATE DATABASE seal_member DEFAULT CHARACTER SET gb2312;

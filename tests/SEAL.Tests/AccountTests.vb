@@ -1,4 +1,4 @@
-''' <summary>注册账号 (member) and 发送装备 (store), opened from the main window.</summary>
+''' <summary>注册账号 (member), 发送装备 (store) and 设置商城币 (shop), opened from the main window.</summary>
 Public Class AccountTests
     Inherits UiTest
 
@@ -63,5 +63,27 @@ Public Class AccountTests
         f.txtID.Text = "bob"
         Assert.Equal("仓库已满,无法放入其他物品", Click(f.btnOK))
         Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM gdb0101.store WHERE it0 = 5005 OR it79 = 5005"))
+    End Sub
+
+    <Fact>
+    Public Sub ShopSetsTheMallCoinsOfAnAccount()
+        Click(Login().btnShop)
+        Dim f = Form(Of shop)()
+        f.txtID.Text = "alice"
+        f.txtPoint.Text = "500"
+        Assert.Equal("设置成功", Click(f.btnOK))
+        Assert.Equal(500, Scalar("SELECT point FROM gdb0101.store WHERE user_id = 'alice'"))
+        Assert.Equal(2500, Scalar("SELECT point FROM gdb0101.store WHERE user_id = 'tom'"))
+    End Sub
+
+    <Fact>
+    Public Sub ShopRejectsEmptyAndUnknownAccounts()
+        Click(Login().btnShop)
+        Dim f = Form(Of shop)()
+        f.txtPoint.Text = "500"
+        Assert.Equal("填写账号", Click(f.btnOK))
+        f.txtID.Text = "nobody"
+        Assert.Equal("未找到该账号", Click(f.btnOK))
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM gdb0101.store WHERE point = 500"))
     End Sub
 End Class
