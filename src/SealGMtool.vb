@@ -79,8 +79,8 @@ Public Class SealGMtool
         objDataView = Nothing
     End Sub
 
-    Private str随机物品 As String
-    Private int随机物品代码 As Integer = 0
+    Public str随机物品 As String
+    Public int随机物品代码 As Integer = 0
     ''' <summary>
     ''' Picks one line of file x at random and stores its two fields in str随机物品 and int随机物品代码. The
     ''' file is read twice: once to count the lines, and once more up to the chosen line. Example:
