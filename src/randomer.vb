@@ -33,7 +33,10 @@ Public Class randomer
         Label12.Text = ""
         lblRealNumber.Text = "0"
         lbl背包物品数量.Text = "0"
-        If Not blnTask Then Exit Sub
+        If Not blnTask Then
+            Label7.Text = "未领取任务"
+            Exit Sub
+        End If
 
         Dim myArray As String() = Split(File.ReadAllText(strFile), "|")
         Label7.Text = myArray(0)
