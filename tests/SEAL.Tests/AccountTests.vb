@@ -54,7 +54,7 @@ Public Class AccountTests
 
     <Fact>
     Public Sub SendRejectsEmptyUnknownAndFullAccounts()
-        Run("UPDATE gdb0101.store SET " & String.Join(",", Enumerable.Range(0, 80).Select(Function(i) "it" & i & " = 1")) & " WHERE user_id = 'bob'")
+        FillStorage("bob")
         Dim f = Store()
         f.txtIT.Text = "5005"
         Assert.Equal("填写账号", Click(f.btnOK))

@@ -103,7 +103,7 @@ Public Class TaskTests
         Dim line = File.ReadAllLines("任务设置/普通奖励.txt").Single(Function(l) l.EndsWith("|" & code))
         Assert.Contains(line.Split("|"c)(0), f.Label10.Text)
 
-        Run("UPDATE gdb0101.store SET " & String.Join(",", Enumerable.Range(0, 80).Select(Function(i) "it" & i & " = 1")) & " WHERE user_id = 'alice'")
+        FillStorage("alice")
         Assert.Equal("仓库已满,无法放入其他物品", HandIn(f, 0, 9))
     End Sub
 End Class

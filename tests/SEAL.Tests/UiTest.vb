@@ -64,6 +64,11 @@ Public MustInherit Class UiTest
         End Using
     End Sub
 
+    ''' <summary>Puts an item in all 80 storage slots of the account.</summary>
+    Protected Shared Sub FillStorage(account As String)
+        Run("UPDATE gdb0101.store SET " & String.Join(",", Enumerable.Range(0, 80).Select(Function(i) "it" & i & " = 1")) & " WHERE user_id = '" & account & "'")
+    End Sub
+
     Protected Shared Function Scalar(sql As String) As Object
         Using c As New MySqlConnection(Db), cmd As New MySqlCommand(sql, c)
             c.Open()
