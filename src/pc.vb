@@ -216,6 +216,8 @@ Public Class pc
 
     Private Sub cboSearch_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSearch.SelectedIndexChanged
         Dim i As Integer = -1
+        ' Back to the first row before filtering: Mono keeps a position past the filtered rows.
+        objCurrentManager.Position = 0
         ' Index 0 is 账号 (user_id) and index 1 is 角色 (char_name), in the order of the cboSearch
         ' items.
         Select Case cboSearch.SelectedIndex

@@ -68,4 +68,16 @@ Public Class MainWindowTests
         Assert.Equal("2", f.txtRecordPosition.Text.Split("/"c)(1).Trim())
         Assert.Equal("bob", f.txtID.Text)
     End Sub
+
+    <Fact>
+    Public Sub FindFromTheLastRowShowsTheMatch()
+        Dim f = Login()
+        Click(f.btnMoveLast)
+        f.txtSearch.Text = "ar"
+        f.cboSearch.SelectedIndex = 1
+        Assert.Equal("archer", f.txtName.Text)
+        Assert.Equal("1 / 1", f.txtRecordPosition.Text)
+        Click(f.btnMoveFirst)
+        Assert.Equal("archer", f.txtName.Text)
+    End Sub
 End Class
