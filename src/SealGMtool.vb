@@ -62,6 +62,7 @@ Public Class SealGMtool
         Catch ex As Exception
             MessageBox.Show("使用该用户名、密码登陆失败", "提示", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             login.Close()
+            Exit Sub
         End Try
 
         ' The rows go into the table "pc", and objDataView wraps that table. One of the 连接数据库

@@ -5,12 +5,13 @@ Public Class pc
 
     ''' <summary>
     ''' Loads the rows and takes the CurrencyManager for the same DataView the text boxes bind to,
-    ''' so moving its Position moves every bound field together. Must run before BindFields.
+    ''' so moving its Position moves every bound field together. Must run before BindFields. When
+    ''' the first load cannot log in there is no view, and the manager stays Nothing.
     ''' </summary>
     Public Sub FillDataSetAndView()
         objclass.连接数据库pc()
         objclass.填充数据源()
-        objCurrentManager = Me.BindingContext(objclass.objDataView)
+        If objclass.objDataView IsNot Nothing Then objCurrentManager = Me.BindingContext(objclass.objDataView)
     End Sub
 
     Private Sub BindFields()
@@ -71,6 +72,7 @@ Public Class pc
 
     Private Sub pc_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         FillDataSetAndView()
+        If objCurrentManager Is Nothing Then Exit Sub
         BindFields()
         ShowPosition()
 
@@ -109,9 +111,11 @@ Public Class pc
 
         Dim command As New MySqlCommand
         Dim myposition As Integer
-        ' The position is saved here because the reload below rebuilds the view and rebinding
-        ' starts again at the first row.
+        ' The position, sort and filter are saved here because the reload below rebuilds the view
+        ' unsorted and unfiltered, and rebinding starts again at the first row.
         myposition = objCurrentManager.Position
+        Dim strSort As String = objclass.objDataView.Sort
+        Dim strFilter As String = objclass.objDataView.RowFilter
 
         command.Connection = objclass.objConnection
         command.CommandText = "UPDATE pc SET levelup_point = @levelup_point,strength = @strength,dexterity = @dexterity,intelligence = @intelligence,constitution = @constitution,mentality = @mentality,sense = @sense,level = @level,fame = @fame,job = @job,skillup_point = @skillup_point,expert_skillup_point = @expert_skillup_point,money = @money,map_num = @map_num,x = @x,y = @y WHERE char_name = @char_name"
@@ -146,6 +150,8 @@ Public Class pc
         ' holds.
         objclass.objConnection.Close()
         FillDataSetAndView()
+        objclass.objDataView.Sort = strSort
+        objclass.objDataView.RowFilter = strFilter
         BindFields()
         ' Restores the saved row. The manager clamps it if the row count shrank.
         objCurrentManager.Position = myposition
@@ -225,10 +231,10 @@ Public Class pc
                 ' The asterisks on both sides make this a contains match. The filter uses the
                 ' search text at the moment the combo changes; editing the text later does not
                 ' filter again.
-                objclass.objDataView.RowFilter = "user_id like '*" + txtSearch.Text + "*'"
+                objclass.objDataView.RowFilter = "user_id like '*" + txtSearch.Text.Replace("'", "''") + "*'"
                 objclass.objDataView.Sort = "user_id"
             Case 1
-                objclass.objDataView.RowFilter = "char_name like '*" + txtSearch.Text + "*'"
+                objclass.objDataView.RowFilter = "char_name like '*" + txtSearch.Text.Replace("'", "''") + "*'"
                 objclass.objDataView.Sort = "char_name"
 
         End Select

@@ -42,6 +42,20 @@ Public Class MainWindowTests
         Assert.Equal("777", f.txtMONEY.Text)
         Assert.Equal("2 / 5", f.txtRecordPosition.Text)
         Assert.Equal("设置成功", f.ToolStripStatusLabel1.Text)
+
+        f.cboSort.SelectedIndex = 7
+        Click(f.btnMoveNext)
+        f.txtMONEY.Text = "1234"
+        Click(f.btnUpdate)
+        Assert.Equal("剑客", f.txtName.Text)
+        Assert.Equal(1234, Scalar("SELECT money FROM gdb0101.pc WHERE char_name = '剑客'"))
+        f.txtSearch.Text = "bob"
+        f.cboSearch.SelectedIndex = 0
+        Click(f.btnMoveNext)
+        Dim name = f.txtName.Text
+        Click(f.btnUpdate)
+        Assert.Equal(name, f.txtName.Text)
+        Assert.Equal("2 / 2", f.txtRecordPosition.Text)
     End Sub
 
     <Fact>
@@ -58,6 +72,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub FindByCharacterAndAccountFiltersTheRows()
+        Run("INSERT INTO gdb0101.pc (char_name, user_id) VALUES ('d''art', 'tom')")
         Dim f = Login()
         f.txtSearch.Text = "剑"
         f.cboSearch.SelectedIndex = 1
@@ -67,6 +82,25 @@ Public Class MainWindowTests
         f.cboSearch.SelectedIndex = 0
         Assert.Equal("2", f.txtRecordPosition.Text.Split("/"c)(1).Trim())
         Assert.Equal("bob", f.txtID.Text)
+        f.txtSearch.Text = "d'a"
+        f.cboSearch.SelectedIndex = 1
+        Assert.Equal("d'art", f.txtName.Text)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordSaysSoAndClosesTheLogin()
+        Dim f = Form(Of login)()
+        f.txtIP.Text = "127.0.0.1"
+        f.txtMysqlName.Text = "gm"
+        f.txtMysqlPW.Text = "wrong"
+        f.Show()
+        Dim thrown As Exception = Nothing
+        Dim h As Threading.ThreadExceptionEventHandler = Sub(s, e) thrown = e.Exception
+        AddHandler Application.ThreadException, h
+        Assert.Equal("使用该用户名、密码登陆失败", Click(f.btnOK))
+        RemoveHandler Application.ThreadException, h
+        Assert.True(f.IsDisposed)
+        Assert.Null(thrown)
     End Sub
 
     <Fact>
