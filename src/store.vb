@@ -239,7 +239,8 @@ Public Class store
             objCommand.ExecuteNonQuery()
 
         Catch exp As Exception
-            MessageBox.Show(exp.Message)
+            objclass.objConnection.Close()
+            MessageBox.Show(exp.Message) : Exit Sub
         End Try
         ' Exceptions from Open and ExecuteNonQuery are caught above, so the connection is always
         ' closed before the method returns here.

@@ -62,6 +62,9 @@ Public Class AccountTests
         Assert.Equal("未找到该账号", Click(f.btnOK))
         f.txtID.Text = "bob"
         Assert.Equal("仓库已满,无法放入其他物品", Click(f.btnOK))
+        f.txtID.Text = "alice"
+        f.txtIO.Text = "x"
+        Assert.DoesNotContain("已经放至", Click(f.btnOK))
         Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM gdb0101.store WHERE it0 = 5005 OR it79 = 5005"))
     End Sub
 
