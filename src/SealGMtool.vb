@@ -120,6 +120,7 @@ Public Class SealGMtool
             For i As Integer = 1 To intrandom
                 tempstr = tr.ReadLine()
             Next
+            tr.Close()
             Dim myArray As String()
             ' Each line must hold "name|code", with an integer after the first "|". A line without
             ' "|" or with a non-numeric code throws here.
@@ -371,6 +372,7 @@ Public Class SealGMtool
             objCmd.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            objConnection.Close() : Exit Sub
         End Try
         objConnection.Close()
         randomer.Label10.Text = "获得金钱" & 金钱数量 & ", " & randomer.cboMember.SelectedValue.ToString & " 撇了撇钱袋，说道;哎,好歹蚂蚱也是肉哇!"
@@ -397,6 +399,7 @@ Public Class SealGMtool
             objCmd.ExecuteNonQuery()
         Catch ex As Exception
             messagebox.show(ex.Message())
+            objConnection.Close() : Exit Sub
         End Try
         objConnection.Close()
         randomer.Label10.Text = randomer.cboMember.SelectedValue.ToString & " 摆地摊出售假冒伪劣产品，受到城管查处，罚款 " & 金钱数量 & " 金币!"
@@ -423,6 +426,7 @@ Public Class SealGMtool
             objCmd.ExecuteNonQuery()
         Catch ex As Exception
             messagebox.show(ex.Message())
+            objConnection.Close() : Exit Sub
         End Try
         objConnection.Close()
         randomer.Label10.Text = randomer.cboMember.SelectedValue.ToString & " 出门做好事，把不要过马路的老太太愣是扶了过去，经验值 - " & 经验数量 & " ."
@@ -449,6 +453,7 @@ Public Class SealGMtool
             objCmd.ExecuteNonQuery()
         Catch ex As Exception
             messagebox.show(ex.Message())
+            objConnection.Close() : Exit Sub
         End Try
         objConnection.Close()
         randomer.Label10.Text = randomer.cboMember.SelectedValue.ToString & " 打自出生以来，貌美如<如花>，远近闻名，声望值 + " & 声望数量 & " ."
@@ -487,6 +492,7 @@ Public Class SealGMtool
             objCmd.ExecuteNonQuery()
         Catch ex As Exception
             messagebox.show(ex.Message())
+            objConnection.Close() : Exit Sub
         End Try
         objConnection.Close()
         randomer.Label10.Text = randomer.cboMember.SelectedValue.ToString & " 练武多年，某日如厕，突然茅塞顿开，获得经验值 " & 经验数量 & " 点! "
@@ -513,6 +519,7 @@ Public Class SealGMtool
             objCmd.ExecuteNonQuery()
         Catch ex As Exception
             messagebox.show(ex.Message())
+            objConnection.Close() : Exit Sub
         End Try
         objConnection.Close()
         randomer.Label10.Text = randomer.cboMember.SelectedValue.ToString & " 不久前丢失的手机中的艳照被曝光，在网络上一夜爆红，声望 + " & 声望数量 & " 点! "
@@ -592,11 +599,14 @@ Public Class SealGMtool
                 objCmd.CommandText = "UPDATE pc SET eo6 = eo6 + 1 WHERE char_name = @name"
         End Select
         objCmd.CommandType = CommandType.Text
-        ' Unlike the other updates in this class, this one has no Try block, so a failure here
-        ' reaches the caller.
-        objConnection.Open()
-        objCmd.ExecuteNonQuery()
-        objConnection.Close()
+        ' Unlike the other updates in this class, this one catches nothing, so a failure here
+        ' reaches the caller; Finally still closes the connection.
+        Try
+            objConnection.Open()
+            objCmd.ExecuteNonQuery()
+        Finally
+            objConnection.Close()
+        End Try
         randomer.Label10.Text = randomer.cboMember.SelectedValue.ToString & " 超级小宇宙大爆发，获得  " & tempstr1 & "  等级 +1 的奖励！"
         randomer.Label10.ForeColor = Color.Maroon
     End Sub
@@ -642,6 +652,7 @@ Public Class SealGMtool
             objCmd.ExecuteNonQuery()
         Catch err As Exception
             MessageBox.Show(err.Message)
+            objConnection.Close() : Exit Sub
         End Try
         objConnection.Close()
 
