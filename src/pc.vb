@@ -58,7 +58,7 @@ Public Class pc
         ToolStripStatusLabel1.Text = "数据读取完毕"
     End Sub
 
-    '第二步：创建自己的ShowPosition方法（位置显示）
+    '位置显示
     Private Sub ShowPosition()
         ' Position is zero-based, so the fifth of 20 rows shows "5 / 20". With no rows Position is
         ' -1 and the box shows "0 / 0".
@@ -221,7 +221,6 @@ Public Class pc
     End Sub
 
     Private Sub cboSearch_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSearch.SelectedIndexChanged
-        Dim i As Integer = -1
         ' Back to the first row before filtering: Mono keeps a position past the filtered rows.
         objCurrentManager.Position = 0
         ' Index 0 is 账号 (user_id) and index 1 is 角色 (char_name), in the order of the cboSearch
