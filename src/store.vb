@@ -20,10 +20,10 @@ Public Class store
         ' The value -1 means no free slot. It stays -1 only when all 80 it columns are non-zero,
         ' and then it falls to Case Else.
         Dim count As Integer = -1
-        Dim swh As String
+        Dim strColumn As String
         Dim objCommand As New MySqlCommand()
-        Dim aCommand As New MySqlDataAdapter("SELECT * FROM store WHERE user_id = @user_id", objclass.objConnection)
-        aCommand.SelectCommand.Parameters.AddWithValue("@user_id", txtID.Text)
+        Dim objDataAdapter As New MySqlDataAdapter("SELECT * FROM store WHERE user_id = @user_id", objclass.objConnection)
+        objDataAdapter.SelectCommand.Parameters.AddWithValue("@user_id", txtID.Text)
         Dim objDataSet As New DataSet()
         Dim objDataView As DataView
         ' An empty account is rejected before Fill, so no query runs for it.
@@ -35,7 +35,7 @@ Public Class store
 
         ' Fill opens the shared connection itself when it is closed and leaves it closed again
         ' afterwards. That is why the explicit Open below is needed only for the update.
-        aCommand.Fill(objDataSet, "store")
+        objDataAdapter.Fill(objDataSet, "store")
         objDataView = New DataView(objDataSet.Tables("store"))
         objDataView.Sort = "user_id"
         ' The adapter has already filtered on user_id, so this Find only tells whether any row
@@ -47,8 +47,8 @@ Public Class store
         ' The scan runs from slot 0 upward and stops at the first free one. For example, if it0 to
         ' it2 are non-zero and it3 is 0, count becomes 3.
         For i = 0 To 79 Step 1
-            swh = "it" & i
-            objDataView.Sort = swh
+            strColumn = "it" & i
+            objDataView.Sort = strColumn
             ' A slot counts as free when its it column holds 0. Find only works on the column
             ' named in Sort, which is why Sort is reset for every column. Find searches every row
             ' in the view, so if several rows share the user_id, a zero in any of them is taken.
