@@ -103,14 +103,14 @@ Public Class SealGMtool
         If blnIsExists Then
             Dim intSum As Integer = 0
             Dim intrandom As Integer
-            Dim tw0 As New StreamReader(x)
+            Dim trCount As New StreamReader(x)
             Dim tr As StreamReader
             Dim tempstr As String = String.Empty
-            While Not tw0.ReadLine() Is Nothing
+            While Not trCount.ReadLine() Is Nothing
                 intSum += 1
             End While
-            tw0.Close()
-            tw0.Dispose()
+            trCount.Close()
+            trCount.Dispose()
             tr = New StreamReader(x)
             intrandom = 0
             ' randomer.objRam is replaced on every read, and 高级奖励 draws from that same instance
