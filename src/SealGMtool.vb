@@ -345,7 +345,7 @@ Public Class SealGMtool
         objConnection.Open()
         objCmd.ExecuteNonQuery()
         Catch ex As Exception
-            messagebox.show(ex.Message())
+            MessageBox.Show(ex.Message)
         End Try
         objConnection.Close()
     End Sub
@@ -398,7 +398,7 @@ Public Class SealGMtool
             objConnection.Open()
             objCmd.ExecuteNonQuery()
         Catch ex As Exception
-            messagebox.show(ex.Message())
+            MessageBox.Show(ex.Message)
             objConnection.Close() : Exit Sub
         End Try
         objConnection.Close()
@@ -425,7 +425,7 @@ Public Class SealGMtool
             objConnection.Open()
             objCmd.ExecuteNonQuery()
         Catch ex As Exception
-            messagebox.show(ex.Message())
+            MessageBox.Show(ex.Message)
             objConnection.Close() : Exit Sub
         End Try
         objConnection.Close()
@@ -452,7 +452,7 @@ Public Class SealGMtool
             objConnection.Open()
             objCmd.ExecuteNonQuery()
         Catch ex As Exception
-            messagebox.show(ex.Message())
+            MessageBox.Show(ex.Message)
             objConnection.Close() : Exit Sub
         End Try
         objConnection.Close()
@@ -491,7 +491,7 @@ Public Class SealGMtool
             objConnection.Open()
             objCmd.ExecuteNonQuery()
         Catch ex As Exception
-            messagebox.show(ex.Message())
+            MessageBox.Show(ex.Message)
             objConnection.Close() : Exit Sub
         End Try
         objConnection.Close()
@@ -518,7 +518,7 @@ Public Class SealGMtool
             objConnection.Open()
             objCmd.ExecuteNonQuery()
         Catch ex As Exception
-            messagebox.show(ex.Message())
+            MessageBox.Show(ex.Message)
             objConnection.Close() : Exit Sub
         End Try
         objConnection.Close()
@@ -662,7 +662,7 @@ Public Class SealGMtool
             ' relative to the process's current directory.
             My.Computer.FileSystem.DeleteFile("Task\" & randomer.cboMember.SelectedValue.ToString & ".dat")
         Catch ex As Exception
-            MsgBox(ex.Message())
+            MsgBox(ex.Message)
             Exit Sub
         End Try
         ' Re-enables btnOK only after both the database change and the file deletion have
