@@ -111,6 +111,9 @@ Public Class pc
 
         Dim command As New MySqlCommand
         Dim myposition As Integer
+        ' Ends the edit that the typed value opened in the bound row, so the rebuild below does not
+        ' bring it back over the next row shown.
+        objCurrentManager.EndCurrentEdit()
         ' The position, sort and filter are saved here because the reload below rebuilds the view
         ' unsorted and unfiltered, and rebinding starts again at the first row.
         myposition = objCurrentManager.Position

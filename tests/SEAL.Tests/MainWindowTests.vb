@@ -59,6 +59,25 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub SecondUpdateAfterSortWritesTheShownRow()
+        ' Moving the focus to 执行修改, as a user's click does, pushes the typed money into the row.
+        Dim f = Login()
+        f.cboSort.SelectedIndex = 7
+        f.txtMONEY.Focus()
+        f.txtMONEY.Text = "1111"
+        f.btnUpdate.Focus()
+        Click(f.btnUpdate)
+        Click(f.btnMoveNext)
+        f.txtMONEY.Focus()
+        f.txtMONEY.Text = "60000"
+        f.btnUpdate.Focus()
+        Click(f.btnUpdate)
+        Assert.Equal("剑客", f.txtName.Text)
+        Assert.Equal(60000, Scalar("SELECT money FROM gdb0101.pc WHERE char_name = '剑客'"))
+        Assert.Equal(1111, Scalar("SELECT money FROM gdb0101.pc WHERE char_name = 'priest'"))
+    End Sub
+
+    <Fact>
     Public Sub SortByMoneyShowsTheRichestFirst()
         Dim f = Login()
         Click(f.btnMoveLast)
